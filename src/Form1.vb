@@ -38,7 +38,7 @@ Public Class Form1
 
     Private Sub btn_Calculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Calculate.Click
         Dim total_inches As Single = 0.0
-        Dim bmi As Single
+        Dim bmi As Double
         Dim option_susceptibility As String
         Dim ideal_weight As Integer
         Dim weight As Integer = 0

@@ -105,6 +105,7 @@ Public Class Form1Tests
     <InlineData("5", "10", "125", "Body type: Underweight")>
     <InlineData("5", "10", "174", "Body type: Healthy Weight")>
     <InlineData("5", "10", "209", "Body type: Overweight")>
+    <InlineData("5", "5", "240", "Body type: Obese")>
     <InlineData("5", "10", "280", "Body type: Extremely Obese")>
     Public Sub BodyTypeFollowsTheBmiBands(feet As String, inches As String, weight As String, bodyType As String)
         Enter(feet, inches, weight)
