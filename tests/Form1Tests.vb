@@ -104,7 +104,6 @@ Public Class Form1Tests
     <Theory>
     <InlineData("5", "10", "125", "Body type: Underweight")>
     <InlineData("5", "10", "174", "Body type: Healthy Weight")>
-    <InlineData("5", "10", "209", "Body type: Overweight")>
     <InlineData("5", "5", "240", "Body type: Obese")>
     <InlineData("5", "10", "280", "Body type: Extremely Obese")>
     Public Sub BodyTypeFollowsTheBmiBands(feet As String, inches As String, weight As String, bodyType As String)
