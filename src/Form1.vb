@@ -39,7 +39,7 @@ Public Class Form1
     Private Sub btn_Calculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Calculate.Click
         Dim total_inches As Single = 0.0
         Dim bmi As Double
-        Dim option_susceptibility As String
+        Dim susceptibility As String
         Dim ideal_weight As Integer
         Dim weight As Integer = 0
         Dim waist As Single
@@ -48,7 +48,7 @@ Public Class Form1
         bmi = 0
         ' Stays "average" when a waist is given but BMI is under 25, or when the waist is zero or
         ' negative.
-        option_susceptibility = "average"
+        susceptibility = "average"
 
         'input validation 
         If cbx_Feet.Text = "" Then
@@ -118,42 +118,42 @@ Public Class Form1
                 'get waist measurement converted to a single
                 waist = Single.Parse(txt_waist.Text)
 
-                'use waist measurement to determine risk "susceptibility" option_susceptibility
+                'use waist measurement to determine risk "susceptibility"
                 If bmi >= 25 Then
                     ' The checks run in rising BMI order and each overwrites the last, so the
                     ' highest band that matches wins.
-                    option_susceptibility = "increased"
+                    susceptibility = "increased"
                     If rad_Male.Checked = True And waist > 40 Then
-                        option_susceptibility = "high"
+                        susceptibility = "high"
                     End If
                     If rad_Female.Checked = True And waist > 35 Then
-                        option_susceptibility = "high"
+                        susceptibility = "high"
                     End If
                 End If
 
                 If bmi >= 30 Then
-                    option_susceptibility = "high"
+                    susceptibility = "high"
                     If rad_Male.Checked = True And waist > 40 Then
-                        option_susceptibility = "very high"
+                        susceptibility = "very high"
                     End If
                     If rad_Female.Checked = True And waist > 35 Then
-                        option_susceptibility = "very high"
+                        susceptibility = "very high"
                     End If
                 End If
 
                 If bmi >= 35 Then
-                    option_susceptibility = "very high"
+                    susceptibility = "very high"
                 End If
 
                 If bmi >= 40 Then
-                    option_susceptibility = "extremely high"
+                    susceptibility = "extremely high"
                 End If
 
             End If
 
         Else
-            'if waist measurement not entered then set default value for option_susceptibility
-            option_susceptibility = "unknown"
+            'if waist measurement not entered then set default value for susceptibility
+            susceptibility = "unknown"
         End If
 
         'display calculation for healthy weight
@@ -164,10 +164,10 @@ Public Class Form1
         lbl_Results.Text += Chr(13) & Chr(10) & "Maximim healthy weight: " & ideal_weight.ToString & " pounds, " & "a difference of " & (weight - ideal_weight).ToString & " pounds."
 
         'display disease susceptibility
-        lbl_Results.Text += Chr(13) & Chr(10) & "Weight-related disease risk is " & option_susceptibility & "."
+        lbl_Results.Text += Chr(13) & Chr(10) & "Weight-related disease risk is " & susceptibility & "."
 
         'give warning about cannot calculate susceptibility without waist measurement
-        If option_susceptibility = "unknown" Then
+        If susceptibility = "unknown" Then
             lbl_Results.Text += Chr(13) & Chr(10) & "(Cannot determine risk without waist measurement.)"
         End If
 
