@@ -19,19 +19,15 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'populate list boxes
         Dim i As Integer = 0
-        Dim arr1(7) As Object
         ' Adds feet 3 through 8, then an empty entry that the feet check rejects on View Results.
         For i = 1 To 6
-            arr1(i) = i + 2
-            cbx_Feet.Items.Add(arr1(i))
+            cbx_Feet.Items.Add(i + 2)
         Next
         cbx_Feet.Items.Add("")
 
-        Dim arr2(13) As Object
         ' Adds inches 0 through 11, with the same empty entry after them.
         For i = 0 To 11
-            arr2(i) = i
-            cbx_Inches.Items.Add(arr2(i))
+            cbx_Inches.Items.Add(i)
         Next
         cbx_Inches.Items.Add("")
     End Sub
